@@ -28,4 +28,8 @@ Public Class frmAboutDKMC
         Me.Close()
     End Sub
 
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        System.Diagnostics.Process.Start("http://www.mailchecker.example")
+    End Sub
+
 End Class

@@ -158,6 +158,22 @@ Partial Friend Class frmAlert
 
     End Sub
 
+    ''' <summary>
+    ''' Loads settings.xml from beside the program, where cmdSet_Click saves it, puts its minutes
+    ''' into force and places the form at the lower right of the screen.
+    ''' </summary>
+    Private Sub frmAlert_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        If loadSettings(System.Windows.Forms.Application.StartupPath & "\settings.xml") Then
+            displayCurrentSettings(True)
+        End If
+        ' Mono's CheckBox raises no CheckStateChanged when Checked is set, so the loaded choice is
+        ' put in force here.
+        chkStayontop_CheckStateChanged(chkStayontop, EventArgs.Empty)
+        CheckFrequency = cboMin.Text
+        Me.Left = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Right - Me.Width
+        Me.Top = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Bottom - Me.Height
+    End Sub
+
     Private Function putFile() As String
         Dim SaveFileDialog As New SaveFileDialog
 
@@ -238,6 +254,16 @@ Partial Friend Class frmAlert
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Opens the newest unread mail of the inbox in Outlook; with none unread it does nothing.
+    ''' </summary>
+    Private Sub OpenNewMail()
+        Dim mail As Outlook.MailItem = NewestUnreadMail()
+        If mail IsNot Nothing Then
+            mail.Display()
+        End If
+    End Sub
+
     Private Sub cmdRead_Click()
         OpenNewMail()
         Me.Close()
@@ -258,6 +284,7 @@ Partial Friend Class frmAlert
         f2.imgSettings.Visible = True
         f2.Height = VB6.TwipsToPixelsY(2896)
         Me.Top = f2.Top + 113
+        CheckFrequency = cboMin.Text
         ' The path is fixed beside the executable, so the "<NULL>" check always passes here.
         Dim mFileName As String = System.Windows.Forms.Application.StartupPath & "\settings.xml"
         If mFileName <> "<NULL>" Then
@@ -371,6 +398,13 @@ Partial Friend Class frmAlert
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the form above other windows while the box is checked.
+    ''' </summary>
+    Private Sub chkStayontop_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Me.TopMost = chkStayontop.Checked
     End Sub
 
     Private Sub chkStayontop_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkStayontop.CheckedChanged
