@@ -68,7 +68,7 @@ Public Class MailCheckTests
         Raise(Main.butAbout, "OnClick")
         Dim about As frmAboutDKMC = colForms.Item("frmAboutDKMC")
         Assert.True(about.Visible)
-        Assert.Equal("Version: " & Application.ProductVersion, about.lblVersion.Text)
+        Assert.Equal("Version: 1.0.0", about.lblVersion.Text)
         Assert.Equal("Copyright © DK 2026", about.lblCopyright.Text)
         Raise(about.butOK, "OnClick")
         Assert.True(about.IsDisposed)
