@@ -14,7 +14,7 @@ Module UpgradeSupport
 	Friend Function NewestUnreadMail() As Outlook.MailItem
 		Dim newest As Outlook.MailItem = Nothing
 		For Each mail As Outlook.MailItem In OutlookApplication_definst.GetNamespace("MAPI").GetDefaultFolder(Outlook.OlDefaultFolders.olFolderInbox).Items
-			If mail.UnRead And (newest Is Nothing OrElse mail.ReceivedTime > newest.ReceivedTime) Then
+			If mail.UnRead AndAlso (newest Is Nothing OrElse mail.ReceivedTime > newest.ReceivedTime) Then
 				newest = mail
 			End If
 		Next

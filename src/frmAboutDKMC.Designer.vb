@@ -88,11 +88,8 @@ Partial Class frmAboutDKMC
         '
         'frmAboutDKMC
         '
-        Me.AcceptButton = Me.butOK
         Me.ClientSize = New System.Drawing.Size(344, 213)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.PictureBox1, Me.lblName, Me.Label1, Me.lblVersion, Me.lblCopyright, Me.Label2, Me.LinkLabel1, Me.Label3, Me.Label4, Me.butOK})
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
-        Me.MaximizeBox = False
         Me.Text = "About DKMailChecker"
         Me.ResumeLayout(False)
 

@@ -158,9 +158,7 @@ Partial Class frmAlert
         Me.ClientSize = New System.Drawing.Size(300, 193)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Image2, Me.Label5, Me.Image1, Me.Shape1, Me.Frame2, Me.lblOK, Me.lblRead, Me.LinkLabel1, Me.imgSettings, Me.Shape2, Me.Frame1})
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
-        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
-        Me.Text = "New mail"
         Me.ResumeLayout(False)
 
     End Sub
