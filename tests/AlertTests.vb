@@ -34,7 +34,6 @@ Public Class AlertTests
         Dim alert As frmAlert = OpenAlert()
         Assert.Equal("5", alert.cboMin.Text)
         Assert.True(alert.chkStayontop.Checked)
-        Assert.True(alert.chkStayontop.Checked)
         Assert.True(alert.TopMost)
         Assert.Equal("5", CheckFrequency)
     End Sub
