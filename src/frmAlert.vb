@@ -14,11 +14,11 @@ Partial Friend Class frmAlert
     Private Shared m_InitializingDefInstance As Boolean
 
     'cColSettings contains the settings for our application which is complied as object
-    'from our class modul. cIntCurContact holds the index value of the current displayed
+    'from our class modul. cIntCurSetting holds the index value of the current displayed
     'setting within that collection
 
     Dim cColSettings As New Collection
-    Dim cIntCurContact As Integer
+    Dim cIntCurSetting As Integer
 
     Private Declare Function SetWindowPos Lib "user32" (ByVal hwnd As Integer, _
       ByVal hWndInsertAfter As Integer, ByVal x As Integer, _
@@ -137,13 +137,13 @@ Partial Friend Class frmAlert
     End Function
 
     ''' <summary>
-    ''' Always shows the first entry, because Collection is 1-based, whatever cIntCurContact holds.
+    ''' Always shows the first entry, because Collection is 1-based, whatever cIntCurSetting holds.
     ''' An empty collection blanks the minutes and checks stay-on-top.
     ''' </summary>
     Private Sub displayCurrentSettings(ByVal iReset As Boolean)
 
         If iReset Then
-            cIntCurContact = 1
+            cIntCurSetting = 1
         End If
 
         If cColSettings.Count > 0 Then
