@@ -389,8 +389,8 @@ Partial Friend Class frmAlert
 
 
     Private Sub lblSettings_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef x As Single, ByRef y As Single)
-        Dim keep_this As Object
-        keep_this.BackColor = 15898159
+        Dim settingsLabel As Object
+        settingsLabel.BackColor = 15898159
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
