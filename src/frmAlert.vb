@@ -299,10 +299,6 @@ Partial Friend Class frmAlert
     End Sub
 
     Private Sub frmAlert_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim x As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         lblOK.BackColor = System.Drawing.ColorTranslator.FromOle(16348719)
         lblRead.BackColor = System.Drawing.ColorTranslator.FromOle(16348719)
     End Sub
@@ -349,10 +345,6 @@ Partial Friend Class frmAlert
     End Sub
 
     Private Sub lblOK_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblOK.MouseMove
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim x As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         lblOK.BackColor = System.Drawing.ColorTranslator.FromOle(15898159)
     End Sub
 
@@ -362,10 +354,6 @@ Partial Friend Class frmAlert
     End Sub
 
     Private Sub lblRead_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblRead.MouseMove
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim x As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         lblRead.BackColor = System.Drawing.ColorTranslator.FromOle(15898159)
     End Sub
 

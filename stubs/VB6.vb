@@ -19,11 +19,5 @@ Namespace Microsoft.VisualBasic.Compatibility
         Public Function PixelsToTwipsY(ByVal Y As Double) As Double
             Return Y * TwipsPerInch / DpiY()
         End Function
-
-        Public Function PixelsToTwipsX(ByVal X As Double) As Double
-            Using g As Graphics = Graphics.FromHwnd(IntPtr.Zero)
-                Return X * TwipsPerInch / g.DpiX
-            End Using
-        End Function
     End Module
 End Namespace
